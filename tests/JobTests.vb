@@ -8,6 +8,8 @@ Public Class JobTests
 
     Private ReadOnly forms As Canadian_Stock_Tracker.My.MyProject.MyForms = Canadian_Stock_Tracker.My.MyProject.Forms
     Private ReadOnly startFolder As String = Directory.GetCurrentDirectory()
+    Private site As Process
+    Private dialogsAnswered As Integer
 
     Public Sub New()
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
@@ -19,6 +21,7 @@ Public Class JobTests
         For Each openForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             openForm.Dispose()
         Next
+        If site IsNot Nothing Then site.Kill()
         Directory.SetCurrentDirectory(startFolder)
     End Sub
 
@@ -32,9 +35,47 @@ Public Class JobTests
         Assert.True(condition())
     End Sub
 
+    ''' <summary>Once a modal dialog opens, closes it with the given answer, as its button would.</summary>
+    Private Sub AnswerDialog(ByVal answer As DialogResult)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+                                   If dialog IsNot Nothing Then
+                                       timer.Dispose()
+                                       dialogsAnswered += 1
+                                       dialog.DialogResult = answer
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Records what each Print call hands to the printer, and keeps it from the printer.</summary>
+    Private Shared Function RecordPrints(ByVal document As Drawing.Printing.PrintDocument) As List(Of String)
+        Dim printed As New List(Of String)
+        AddHandler document.BeginPrint, Sub(sender, e)
+                                            printed.Add(document.DocumentName)
+                                            e.Cancel = True
+                                        End Sub
+        Return printed
+    End Function
+
+    ''' <summary>Writes News.txt ("Yes") and the site's three pages, and starts the news-site
+    ''' stand-in on a free loopback port as the program's proxy.</summary>
+    Private Sub StartNewsSite()
+        File.WriteAllText("News.txt", "Yes")
+        Directory.CreateDirectory("site")
+        For Each page As String In {"News", "Services", "Ads"}
+            File.WriteAllText(Path.Combine("site", page & ".txt"), page & " page")
+        Next
+        Dim stub As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NewsSite.exe")
+        site = Process.Start(New ProcessStartInfo("mono", stub & " 0 site") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(site.StandardOutput.ReadLine())
+    End Sub
+
     <Fact>
     Public Sub StartWritesMoveonOnFirstRunAndShowsEula()
         forms.Splash.Show()
+        Assert.Contains("Top Ten Stock Listing", forms.Splash.rtbCopy.Text)
         WaitFor(Function() forms.EULA.Visible)
         Assert.Equal("moveon", File.ReadAllText("moveon.txt"))
         Assert.False(forms.Splash.Visible)
@@ -45,5 +86,132 @@ Public Class JobTests
         forms.Splash.Show()
         WaitFor(Function() forms.EULA.Visible)
         Assert.Equal("earlier", File.ReadAllText("moveon.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub EulaAgreeShowsNewsAndDeclineEndsTheProgram()
+        StartNewsSite()
+        forms.Splash.Show()
+        forms.EULA.Show()
+        forms.EULA.btnDecline.PerformClick()
+        Assert.Empty(Application.OpenForms)
+
+        forms.EULA.Show()
+        forms.EULA.btnAgree.PerformClick()
+        Assert.True(forms.News.Visible)
+        Assert.False(forms.EULA.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub NewsTxtNoSkipsToMain()
+        File.WriteAllText("News.txt", "No")
+        Dim news As Canadian_Stock_Tracker.News = forms.News
+        news.Show()
+        Assert.True(news.IsDisposed)
+        Assert.True(forms.main.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub NewsPageRemindsThenShowsTheSitesThreePages()
+        StartNewsSite()
+        File.WriteAllText("News.txt", "No" & vbNewLine)
+        File.WriteAllText("Modem.txt", "")
+        AnswerDialog(DialogResult.OK)
+        forms.News.Show()
+        Assert.Equal(1, dialogsAnswered)
+        Assert.Equal("News page", forms.News.rtbNews.Text)
+        forms.News.rbServices.Checked = True
+        Assert.Equal("Services page", forms.News.rtbNews.Text)
+        forms.News.rbAds.Checked = True
+        Assert.Equal("Ads page", forms.News.rtbNews.Text)
+        forms.News.rbNews.Checked = True
+        Assert.Equal("News page", forms.News.rtbNews.Text)
+    End Sub
+
+    <Fact>
+    Public Sub NewsPrintPrintsTheShownPageOnlyWhenTheDialogSaysOk()
+        StartNewsSite()
+        forms.News.Show()
+        forms.News.rbAds.Checked = True
+        Dim printed As List(Of String) = RecordPrints(forms.News.pdList)
+        AnswerDialog(DialogResult.Cancel)
+        forms.News.btnPrint.PerformClick()
+        Assert.Empty(printed)
+        AnswerDialog(DialogResult.OK)
+        forms.News.btnPrint.PerformClick()
+        Assert.Equal({"Ads page"}, printed)
+    End Sub
+
+    <Fact>
+    Public Sub NewsCloseGoesToMain()
+        StartNewsSite()
+        forms.News.Show()
+        forms.News.btnClose.PerformClick()
+        Assert.False(forms.News.Visible)
+        Assert.True(forms.main.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub MainOpensSharewareAndClosingItEndsTheProgram()
+        forms.Splash.Show()
+        forms.main.Show()
+        forms.main.btnShareware.PerformClick()
+        Assert.True(forms.Shareware.Visible)
+        forms.main.Close()
+        Assert.Empty(Application.OpenForms)
+    End Sub
+
+    <Fact>
+    Public Sub MailPrintsTheSlipTwiceForEachRegion()
+        forms.Shareware.Show()
+        Dim printed As List(Of String) = RecordPrints(forms.Shareware.pdList)
+        AnswerDialog(DialogResult.Cancel)
+        forms.Shareware.btnMail.PerformClick()
+        Assert.Empty(printed)
+        For Each region As RadioButton In {forms.Shareware.rbOut, forms.Shareware.rbCan, forms.Shareware.tbOn}
+            region.Checked = True
+            AnswerDialog(DialogResult.OK)
+            forms.Shareware.btnMail.PerformClick()
+        Next
+        Assert.Equal(6, printed.Count)
+        Assert.Contains("15.00     Stock Tracker Total", printed(0))
+        Assert.DoesNotContain("1.05     Canadian GST", printed(0))
+        Assert.DoesNotContain("1.20     Ontario PST", printed(0))
+        Assert.Contains("16.05     Stock Tracker Total", printed(2))
+        Assert.Contains("1.05     Canadian GST", printed(2))
+        Assert.DoesNotContain("1.20     Ontario PST", printed(2))
+        Assert.Contains("17.25     Stock Tracker Total", printed(4))
+        Assert.Contains("1.05     Canadian GST", printed(4))
+        Assert.Contains("1.20     Ontario PST", printed(4))
+        For copy As Integer = 0 To 4 Step 2
+            Assert.Equal(printed(copy), printed(copy + 1))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PayPalRemindsThenHandsThePageToTheBrowser()
+        ' The browser stand-in, laid out as run.sh lays it.
+        Dim browser As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/browser"))
+        Dim page As String = Path.GetFullPath("bin/http:/asmptechnologies.example/shareware/paypal")
+        Directory.CreateDirectory(page)
+        Process.Start("ln", "-s " & browser & " " & page & "/paycanadianstocktracker.html").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        File.WriteAllText("Modem.txt", "")
+        forms.Shareware.Show()
+        AnswerDialog(DialogResult.OK)
+        forms.Shareware.btnPay.PerformClick()
+        Assert.Equal(1, dialogsAnswered)
+        WaitFor(Function() File.Exists("browser.log") AndAlso File.ReadAllText("browser.log").EndsWith(vbLf))
+        Assert.Equal("browser: http://asmptechnologies.example/shareware/paypal/paycanadianstocktracker.html" & vbLf, File.ReadAllText("browser.log"))
+    End Sub
+
+    <Fact>
+    Public Sub SharewareCloseGoesBackToMain()
+        forms.main.Show()
+        forms.main.btnShareware.PerformClick()
+        Dim shareware As Canadian_Stock_Tracker.Shareware = forms.Shareware
+        shareware.btnClose.PerformClick()
+        Assert.True(shareware.IsDisposed)
+        Assert.True(forms.main.ContainsFocus)
     End Sub
 End Class
