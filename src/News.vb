@@ -3,6 +3,7 @@ Imports System.Net
 Imports System.Drawing.Printing
 
 Public Class News
+    Private printedLines As Integer
 
     Private Sub News_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim str As String = ""
@@ -34,8 +35,13 @@ Public Class News
             Dim webRespD As WebResponse
             Dim uriD As String = "http://asmptechnologies.com/asmpnews/News.txt"
             webReqD = WebRequest.Create(uriD)
-            ' The request blocks the UI thread, and any WebException escapes the handler.
-            webRespD = webReqD.GetResponse()
+            ' The request blocks the UI thread. A failed request shows its error in place of the page.
+            Try
+                webRespD = webReqD.GetResponse()
+            Catch ex As WebException
+                rtbNews.Text = ex.Message
+                Return
+            End Try
             Dim streamReaderD As New StreamReader(webRespD.GetResponseStream())
             rtbNews.Text = streamReaderD.ReadToEnd()
             streamReaderD.Close()
@@ -51,7 +57,12 @@ Public Class News
         Dim webRespD As WebResponse
         Dim uriD As String = "http://asmptechnologies.com/asmpnews/News.txt"
         webReqD = WebRequest.Create(uriD)
-        webRespD = webReqD.GetResponse()
+        Try
+            webRespD = webReqD.GetResponse()
+        Catch ex As WebException
+            rtbNews.Text = ex.Message
+            Return
+        End Try
         Dim streamReaderD As New StreamReader(webRespD.GetResponseStream())
         rtbNews.Text = streamReaderD.ReadToEnd()
         streamReaderD.Close()
@@ -62,7 +73,12 @@ Public Class News
         Dim webRespD As WebResponse
         Dim uriD As String = "http://asmptechnologies.com/asmpnews/Services.txt"
         webReqD = WebRequest.Create(uriD)
-        webRespD = webReqD.GetResponse()
+        Try
+            webRespD = webReqD.GetResponse()
+        Catch ex As WebException
+            rtbNews.Text = ex.Message
+            Return
+        End Try
         Dim streamReaderD As New StreamReader(webRespD.GetResponseStream())
         rtbNews.Text = streamReaderD.ReadToEnd()
         streamReaderD.Close()
@@ -73,7 +89,12 @@ Public Class News
         Dim webRespD As WebResponse
         Dim uriD As String = "http://asmptechnologies.com/asmpnews/Ads.txt"
         webReqD = WebRequest.Create(uriD)
-        webRespD = webReqD.GetResponse()
+        Try
+            webRespD = webReqD.GetResponse()
+        Catch ex As WebException
+            rtbNews.Text = ex.Message
+            Return
+        End Try
         Dim streamReaderD As New StreamReader(webRespD.GetResponseStream())
         rtbNews.Text = streamReaderD.ReadToEnd()
         streamReaderD.Close()
@@ -83,6 +104,7 @@ Public Class News
         ' print results
         pdList.DocumentName = rtbNews.Text
         pdList.OriginAtMargins = True
+        pdlList.Document = pdList
         If pdlList.ShowDialog() = DialogResult.OK Then
             pdList.Print()
         End If
@@ -97,13 +119,20 @@ Public Class News
     End Sub
 
     ''' <summary>
-    ''' HasMorePages is never set, so only one page prints and text past its edge is cut off.
+    ''' Prints the lines that fit from where the last page ended, and asks for another page while
+    ''' lines are left.
     ''' </summary>
     Private Sub pdList_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdList.PrintPage
         Dim printFont As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
+        Dim linesPerPage As Integer = Int(e.MarginBounds.Height / printFont.GetHeight(e.Graphics))
+        Dim strLines() As String = rtbNews.Text.Split(ControlChars.Lf)
 
         ' set print font
-        e.Graphics.DrawString(rtbNews.Text, _
+        e.Graphics.DrawString(String.Join(ControlChars.Lf, strLines, printedLines, Math.Min(linesPerPage, strLines.Length - printedLines)), _
                    printFont, Brushes.Black, 0, 0)
+        printFont.Dispose()
+        printedLines += linesPerPage
+        e.HasMorePages = printedLines < strLines.Length
+        If Not e.HasMorePages Then printedLines = 0
     End Sub
 End Class

@@ -26,6 +26,7 @@ Public Class Shareware
         Me.makesingledocument()
         pdList.DocumentName = strDocument
         pdList.OriginAtMargins = True
+        pdlList.Document = pdList
 
         If pdlList.ShowDialog = DialogResult.OK Then
             pdList.Print()
@@ -138,6 +139,7 @@ Public Class Shareware
         ' The whole slip is drawn from the margin corner as one page. HasMorePages stays False, so
         ' text below the page is cut off.
         e.Graphics.DrawString(strDocument, fntMyFont, Brushes.Black, 0, 0)
+        fntMyFont.Dispose()
 
     End Sub
 

@@ -22,6 +22,8 @@ Public Class Splash
         ' Only the file's existence is checked. Its content is never read.
         If File.Exists("moveon.txt") Then
             EULA.Show()
+            Me.Visible = False
+            Me.Opacity = 0
         Else
             'Create new file
             Dim fsMoveOn As New FileStream("moveon.txt", FileMode.Create, FileAccess.Write)
@@ -33,7 +35,6 @@ Public Class Splash
             swMoveOn.Close()
 
             EULA.Show()
-            ' The splash is hidden only on this branch, when the file is first created.
             Me.Visible = False
             Me.Opacity = 0
             EULA.Focus()

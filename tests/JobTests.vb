@@ -35,14 +35,16 @@ Public Class JobTests
         Assert.True(condition())
     End Sub
 
-    ''' <summary>Once a modal dialog opens, closes it with the given answer, as its button would.</summary>
-    Private Sub AnswerDialog(ByVal answer As DialogResult)
+    ''' <summary>Once a modal dialog opens, makes the given choice in it, if any, and closes it with
+    ''' the given answer, as its button would.</summary>
+    Private Sub AnswerDialog(ByVal answer As DialogResult, Optional ByVal choose As Action = Nothing)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
                                    If dialog IsNot Nothing Then
                                        timer.Dispose()
                                        dialogsAnswered += 1
+                                       If choose IsNot Nothing Then choose()
                                        dialog.DialogResult = answer
                                    End If
                                End Sub
@@ -126,6 +128,16 @@ Public Class JobTests
         Assert.Equal("Ads page", forms.News.rtbNews.Text)
         forms.News.rbNews.Checked = True
         Assert.Equal("News page", forms.News.rtbNews.Text)
+
+        ' A page the site lacks shows the site's error in its place, at a switch and at load.
+        File.Delete(Path.Combine("site", "Services.txt"))
+        forms.News.rbServices.Checked = True
+        Assert.Contains("(404) Not Found", forms.News.rtbNews.Text)
+        File.Delete(Path.Combine("site", "News.txt"))
+        File.Delete("Modem.txt")
+        forms.News = Nothing
+        forms.News.Show()
+        Assert.Contains("(404) Not Found", forms.News.rtbNews.Text)
     End Sub
 
     <Fact>
@@ -137,9 +149,24 @@ Public Class JobTests
         AnswerDialog(DialogResult.Cancel)
         forms.News.btnPrint.PerformClick()
         Assert.Empty(printed)
-        AnswerDialog(DialogResult.OK)
+        AnswerDialog(DialogResult.OK, Sub() forms.News.pdlList.PrinterSettings.Copies = 2)
         forms.News.btnPrint.PerformClick()
         Assert.Equal({"Ads page"}, printed)
+        Assert.Equal(2, forms.News.pdList.PrinterSettings.Copies)
+
+        ' A text of 200 lines runs over onto more pages, and the next print starts from its top again.
+        forms.News.rtbNews.Text = String.Join(vbLf, Enumerable.Range(1, 200))
+        Dim printPage As Reflection.MethodInfo = GetType(Drawing.Printing.PrintDocument).GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each copy As Integer In {1, 2}
+            Dim page As Drawing.Printing.PrintPageEventArgs
+            Dim pages As Integer = 0
+            Do
+                page = New Drawing.Printing.PrintPageEventArgs(Drawing.Graphics.FromImage(New Drawing.Bitmap(850, 1100)), New Drawing.Rectangle(100, 100, 650, 900), New Drawing.Rectangle(0, 0, 850, 1100), Nothing)
+                printPage.Invoke(forms.News.pdList, {page})
+                pages += 1
+            Loop While page.HasMorePages AndAlso pages < 10
+            Assert.Equal(4, pages)
+        Next
     End Sub
 
     <Fact>
@@ -170,10 +197,11 @@ Public Class JobTests
         Assert.Empty(printed)
         For Each region As RadioButton In {forms.Shareware.rbOut, forms.Shareware.rbCan, forms.Shareware.tbOn}
             region.Checked = True
-            AnswerDialog(DialogResult.OK)
+            AnswerDialog(DialogResult.OK, Sub() forms.Shareware.pdlList.PrinterSettings.Copies = 2)
             forms.Shareware.btnMail.PerformClick()
         Next
         Assert.Equal(6, printed.Count)
+        Assert.Equal(2, forms.Shareware.pdList.PrinterSettings.Copies)
         Assert.Contains("15.00     Stock Tracker Total", printed(0))
         Assert.DoesNotContain("1.05     Canadian GST", printed(0))
         Assert.DoesNotContain("1.20     Ontario PST", printed(0))
