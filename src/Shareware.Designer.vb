@@ -25,7 +25,7 @@ Partial Class Shareware
         Me.Label2 = New System.Windows.Forms.Label
         Me.rbOut = New System.Windows.Forms.RadioButton
         Me.rbCan = New System.Windows.Forms.RadioButton
-        Me.tbOn = New System.Windows.Forms.RadioButton
+        Me.rbOn = New System.Windows.Forms.RadioButton
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
         Me.btnClose = New System.Windows.Forms.Button
@@ -99,17 +99,17 @@ Partial Class Shareware
         Me.rbCan.Text = "Outside Ontario, Canada - GST Only"
         Me.rbCan.UseVisualStyleBackColor = True
         '
-        'tbOn
+        'rbOn
         '
-        Me.tbOn.AutoSize = True
-        Me.tbOn.ForeColor = System.Drawing.Color.Blue
-        Me.tbOn.Location = New System.Drawing.Point(80, 149)
-        Me.tbOn.Name = "tbOn"
-        Me.tbOn.Size = New System.Drawing.Size(197, 17)
-        Me.tbOn.TabIndex = 6
-        Me.tbOn.TabStop = True
-        Me.tbOn.Text = "Inside Ontario, Canada - GST && PST"
-        Me.tbOn.UseVisualStyleBackColor = True
+        Me.rbOn.AutoSize = True
+        Me.rbOn.ForeColor = System.Drawing.Color.Blue
+        Me.rbOn.Location = New System.Drawing.Point(80, 149)
+        Me.rbOn.Name = "rbOn"
+        Me.rbOn.Size = New System.Drawing.Size(197, 17)
+        Me.rbOn.TabIndex = 6
+        Me.rbOn.TabStop = True
+        Me.rbOn.Text = "Inside Ontario, Canada - GST && PST"
+        Me.rbOn.UseVisualStyleBackColor = True
         '
         'Label3
         '
@@ -164,7 +164,7 @@ Partial Class Shareware
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.tbOn)
+        Me.Controls.Add(Me.rbOn)
         Me.Controls.Add(Me.rbCan)
         Me.Controls.Add(Me.rbOut)
         Me.Controls.Add(Me.Label2)
@@ -183,7 +183,7 @@ Partial Class Shareware
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents rbOut As System.Windows.Forms.RadioButton
     Friend WithEvents rbCan As System.Windows.Forms.RadioButton
-    Friend WithEvents tbOn As System.Windows.Forms.RadioButton
+    Friend WithEvents rbOn As System.Windows.Forms.RadioButton
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents btnClose As System.Windows.Forms.Button

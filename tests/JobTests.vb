@@ -195,7 +195,7 @@ Public Class JobTests
         AnswerDialog(DialogResult.Cancel)
         forms.Shareware.btnMail.PerformClick()
         Assert.Empty(printed)
-        For Each region As RadioButton In {forms.Shareware.rbOut, forms.Shareware.rbCan, forms.Shareware.tbOn}
+        For Each region As RadioButton In {forms.Shareware.rbOut, forms.Shareware.rbCan, forms.Shareware.rbOn}
             region.Checked = True
             AnswerDialog(DialogResult.OK, Sub() forms.Shareware.pdlList.PrinterSettings.Copies = 2)
             forms.Shareware.btnMail.PerformClick()
