@@ -10,11 +10,11 @@ Public Class News
         ' The path is relative to the working directory. If News.txt is absent this throws, so the
         ' form never loads.
         Dim fs As New FileStream("News.txt", FileMode.Open, FileAccess.Read)
-        Dim writer As StreamReader
+        Dim reader As StreamReader
 
-        writer = New StreamReader(fs)
-        str = writer.ReadToEnd()
-        writer.Close()
+        reader = New StreamReader(fs)
+        str = reader.ReadToEnd()
+        reader.Close()
 
         ' Only the exact text "No" skips the page. A trailing newline or space in News.txt means
         ' the page is shown.
