@@ -66,7 +66,7 @@ Public Class Shareware
         pst = 0
     End Sub
 
-    Private Sub tbOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbOn.CheckedChanged
+    Private Sub rbOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbOn.CheckedChanged
         gst = 0.07
         pst = 0.08
     End Sub
